@@ -1,0 +1,6 @@
+''' <summary>
+''' Opened by tsbLogs, which the main window keeps disabled: nothing keeps a log yet.
+''' </summary>
+Public Class frmLogs
+
+End Class
