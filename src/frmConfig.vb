@@ -457,6 +457,8 @@ Public Class frmConfig
             DA.Fill(DS)
             SQLConn.Close()
             SQLConn.Dispose()
+            ' The main list gets the group at once, under the RefName that LoadGroups gives it.
+            frmMain.AddGroupToCollection(txtAddGroup.Text, RefNameForImageList)
 
         Catch ex As Exception
             HandleError(ex.ToString)

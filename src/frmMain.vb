@@ -534,7 +534,7 @@ Public Class frmMain
     ''' <param name="RefName">
     ''' Reference Name (Short Name)
     ''' </param>
-    Private Sub AddGroupToCollection(ByVal DisplayName As String, ByVal RefName As String)
+    Public Sub AddGroupToCollection(ByVal DisplayName As String, ByVal RefName As String)
         'Add items to the group collection.
         Try
             'Pass the ListViewGroup with the RefName as ListViewGroup Name and DisplayName as ListViewGroup Text.

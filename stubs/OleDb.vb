@@ -15,7 +15,8 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Only the Data Source of the Jet string is used, with its Windows separators turned into
-        ''' this machine's own.
+        ''' this machine's own. Write-ahead logging lets one connection write while another still
+        ''' reads, as Jet allows.
         ''' </summary>
         Public Overrides Property ConnectionString As String
             Get
@@ -26,7 +27,7 @@ Namespace Global.System.Data.OleDb
                 For Each part As String In value.Split(";"c)
                     Dim pair() As String = part.Split(New Char() {"="c}, 2)
                     If pair.Length = 2 AndAlso pair(0).Trim().Equals("Data Source", StringComparison.OrdinalIgnoreCase) Then
-                        Inner.ConnectionString = "Data Source=" & pair(1).Trim().Replace("\"c, IO.Path.DirectorySeparatorChar)
+                        Inner.ConnectionString = "Data Source=" & pair(1).Trim().Replace("\"c, IO.Path.DirectorySeparatorChar) & ";Journal Mode=Wal"
                     End If
                 Next
             End Set

@@ -4,14 +4,6 @@ Public Class DeviceTests
     Private Const TwoGroups As String = "INSERT INTO ComCat VALUES ('Core Switches', 'Core_Switches', 'CoreSwitches', 3), ('Servers', 'Servers', 'Servers', 13);"
     Private Const TwoDevices As String = "INSERT INTO Componets (ComName, ComIP, ComCat) VALUES ('web1', '127.0.0.1', 'Servers'), ('db1', '127.0.0.1', 'Servers');"
 
-    Private Function OpenFromToolbar(Of T As Form)(ByVal button As Func(Of frmMain, ToolStripButton), ByVal window As Func(Of T)) As T
-        Dim main = Forms.frmMain
-        Assert.Empty(Messages(AddressOf main.Show))
-        button(main).PerformClick()
-        Assert.True(window().Visible)
-        Return window()
-    End Function
-
     Private Function AddDevice(ByVal add As frmAddItem, ByVal name As String, ByVal address As String, ByVal category As String) As List(Of String)
         add.txtName.Text = name
         add.txtIP.Text = address

@@ -21,18 +21,29 @@ Public MustInherit Class WindowTest
         ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Ole DB Services=-4; Data Source=" & databasepath
         EnableScanning = True
         Dim script As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data.sql"))
-        Using cn As New SqliteConnection("Data Source=" & databasepath)
+        Using cn As New SqliteConnection("Data Source=" & databasepath & ";Journal Mode=Wal")
             cn.Open()
             Call New SqliteCommand(script & sql, cn).ExecuteNonQuery()
         End Using
     End Sub
 
     ''' <summary>
+    ''' Starts the main window, presses one of its toolbar buttons and returns the window it opened.
+    ''' </summary>
+    Protected Function OpenFromToolbar(Of T As Form)(ByVal button As Func(Of frmMain, ToolStripButton), ByVal window As Func(Of T)) As T
+        Dim main = Forms.frmMain
+        Assert.Empty(Messages(AddressOf main.Show))
+        Assert.Empty(Messages(AddressOf button(main).PerformClick))
+        Assert.True(window().Visible)
+        Return window()
+    End Function
+
+    ''' <summary>
     ''' Each row of the query as its values joined by "|".
     ''' </summary>
     Protected Function Rows(ByVal sql As String) As List(Of String)
         Dim result As New List(Of String)
-        Using cn As New SqliteConnection("Data Source=" & databasepath)
+        Using cn As New SqliteConnection("Data Source=" & databasepath & ";Journal Mode=Wal")
             cn.Open()
             Dim reader = New SqliteCommand(sql, cn).ExecuteReader()
             While reader.Read()
