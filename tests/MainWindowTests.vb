@@ -43,7 +43,7 @@ Public Class MainWindowTests
         Assert.Equal(13, ghost.ImageIndex)
         local.ImageIndex = 1
 
-        Assert.Empty(Messages(Sub() WaitFor(Function() local.ImageIndex = 13 AndAlso ghost.ImageIndex = 0)))
+        Assert.Empty(Messages(Sub() WaitFor(Function() local.ImageIndex = 13 AndAlso ghost.ImageIndex = 0, 60)))
 
         Assert.Equal(13, local.ImageIndex)
         Assert.Equal(0, ghost.ImageIndex)

@@ -97,5 +97,10 @@ Public MustInherit Class WindowTest
         For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
             window.Dispose()
         Next
+        If databasepath.StartsWith(Path.GetTempPath()) Then
+            For Each file As String In Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(databasepath) & "*")
+                IO.File.Delete(file)
+            Next
+        End If
     End Sub
 End Class
