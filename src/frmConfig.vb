@@ -350,6 +350,7 @@ Public Class frmConfig
 
         Catch myerror As Exception
             HandleError(myerror.ToString)
+            Exit Sub
         End Try
 
         'Remove Group
@@ -421,6 +422,7 @@ Public Class frmConfig
 
         Catch myerror As Exception
             HandleError(myerror.ToString)
+            Exit Sub
         End Try
 
         'Get Selected Icon index
@@ -462,6 +464,7 @@ Public Class frmConfig
 
         Catch ex As Exception
             HandleError(ex.ToString)
+            Exit Sub
         End Try
 
         txtAddGroup.Text = ""
@@ -520,10 +523,6 @@ Public Class frmConfig
     ''' </summary>
     Private Sub btnApplyGroupChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApplyGroupChange.Click
 
-        ' Scanning is turned off while the group is changed. The early exits below return with
-        ' EnableScanning still False and the timer untouched.
-        EnableScanning = False
-
         'Checks
 
         If lstGroups.Text = "" Then
@@ -533,8 +532,8 @@ Public Class frmConfig
 
         Dim index As Integer = GetIconImageIndex()
 
+        ' GetIconImageIndex has already shown its message when it returns 0.
         If index = 0 Then
-            DisplayInformationMsg("Please select an icon")
             Exit Sub
         End If
 
@@ -561,8 +560,11 @@ Public Class frmConfig
 
         Catch ex As Exception
             HandleError(ex.ToString)
+            Exit Sub
         End Try
-        ' Reloads the devices so they pick up the new group icon.
+        ' Scanning is turned off while the main list is reloaded, so that the devices pick up the
+        ' new group icon.
+        EnableScanning = False
         frmMain.LoadComponets()
         EnableScanning = True
         ' The timer is enabled here whatever its state was before.

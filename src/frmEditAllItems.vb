@@ -144,9 +144,9 @@ Public Class frmEditAllItems
 
                 Do While sSQLRead.Read()
 
-                    ' FindItemWithText returns the first item whose text begins with the given
-                    ' name.
-                    frmMain.lvMain.Items.Remove(frmMain.lvMain.FindItemWithText(sSQLRead("ComName").ToString))
+                    ' The search matches the whole name, so a device whose name merely begins with
+                    ' it stays.
+                    frmMain.lvMain.Items.Remove(frmMain.lvMain.FindItemWithText(sSQLRead("ComName").ToString, False, 0, False))
 
                 Loop
                 sSQLRead.Close()
@@ -184,6 +184,7 @@ Public Class frmEditAllItems
 
             Catch ex As Exception
                 HandleError(ex.ToString)
+                frmMain.LoadComponets()
             End Try
             ' The fields and lblID are cleared so the next Trash or Apply needs a fresh selection.
             LoadDevices()
@@ -236,13 +237,14 @@ Public Class frmEditAllItems
 
             Catch ex As Exception
                 HandleError(ex.ToString)
+                Exit Sub
             End Try
             ' Scanning is held off while the main list is edited and reloaded, and is resumed with
             ' the timer at the end.
             EnableScanning = False
             ' The item is looked up by the old name because the record may have been renamed.
-            frmMain.lvMain.Items(frmMain.lvMain.FindItemWithText(OrginalName).Index).Name = txtName.Text
-            frmMain.lvMain.Items(frmMain.lvMain.FindItemWithText(OrginalName).Index).Group = frmMain.LookupGroup(cboCategory.Text)
+            frmMain.lvMain.Items(frmMain.lvMain.FindItemWithText(OrginalName, False, 0, False).Index).Name = txtName.Text
+            frmMain.lvMain.Items(frmMain.lvMain.FindItemWithText(OrginalName, False, 0, False).Index).Group = frmMain.LookupGroup(cboCategory.Text)
             frmMain.lvMain.Refresh()
             LoadDevices()
             LoadGroups()

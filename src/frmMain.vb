@@ -223,7 +223,7 @@ Public Class frmMain
             'Read the Componet Table. 
             While dbread.Read
                 'We need to lookup what group the component belongs to. 
-                group = LookupGroup(CStr(dbread.Item("ComCat")))
+                group = LookupGroup(dbread.Item("ComCat").ToString())
                 'Add the item to the listview, with its group. 
                 AddItem(CStr(dbread.Item("ComName")), group)
                 'Set the component image to UP on load.

@@ -39,7 +39,7 @@ Module modMain
         Dim pingthread As New Threading.Thread(AddressOf PingWork)
         pingthread.Start()
 
-        Do Until pingthread.ThreadState <> ThreadState.Running
+        Do While pingthread.IsAlive
             Application.DoEvents()
         Loop
         Return Result
@@ -74,11 +74,11 @@ Module modMain
             While rd.Read
                 Cat = rd("ComCat").ToString
                 If Status = "UP" Then
-                    frmMain.lvMain.FindItemWithText(ComName).ImageIndex = GetImageIndex(Cat)
+                    frmMain.lvMain.FindItemWithText(ComName, False, 0, False).ImageIndex = GetImageIndex(Cat)
                 ElseIf Status = "DOWN" Then
-                    frmMain.lvMain.FindItemWithText(ComName).ImageIndex = DownIndex
+                    frmMain.lvMain.FindItemWithText(ComName, False, 0, False).ImageIndex = DownIndex
                 ElseIf Status = "REPAIR" Then
-                    frmMain.lvMain.FindItemWithText(ComName).ImageIndex = RepairIndex
+                    frmMain.lvMain.FindItemWithText(ComName, False, 0, False).ImageIndex = RepairIndex
                 End If
 
             End While
@@ -141,7 +141,7 @@ Module modMain
             cmd.Parameters.AddWithValue("?", name)
             rd = cmd.ExecuteReader()
             While rd.Read
-                Dim lvg As ListViewGroup = frmMain.LookupGroup(CStr(rd("ComCat")))
+                Dim lvg As ListViewGroup = frmMain.LookupGroup(rd("ComCat").ToString)
 
                 frmMain.AddItem(CStr(rd("ComName")), lvg)
                 SetImageforItem(CStr(rd("ComName")), "UP")

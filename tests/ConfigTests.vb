@@ -209,6 +209,22 @@ Public Class ConfigTests
     End Sub
 
     <Fact>
+    Public Sub ApplyGroupChangeWithNoGroupOrNoIconAsksForOneAndLeavesScanningOn()
+        NewDatabase(GroupsAndADevice)
+        Dim config = OpenConfig(Function(c) c.TabPage4)
+        Dim shown = Messages(AddressOf config.btnApplyGroupChange.PerformClick)
+        Assert.True(EnableScanning)
+
+        config.lstGroups.SelectedItem = "Servers"
+        config.rb11.Checked = False
+        shown.AddRange(Messages(AddressOf config.btnApplyGroupChange.PerformClick))
+
+        Assert.True(EnableScanning)
+        Assert.Equal({"Please select a group", "Please select an icon"}, shown.Distinct())
+        Assert.Equal({"Servers|13", "Access Points|14"}, Rows("select DisplayName, ImageIndex from ComCat"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteGroupRefusesWhileADeviceIsInItAndRemovesItOnceNoneIs()
         NewDatabase(GroupsAndADevice)
         Dim config = OpenConfig(Function(c) c.TabPage4)

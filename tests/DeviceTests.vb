@@ -12,7 +12,7 @@ Public Class DeviceTests
     End Function
 
     Private Function Shown(ByVal name As String) As String
-        Dim item = Forms.frmMain.lvMain.FindItemWithText(name)
+        Dim item = Forms.frmMain.lvMain.FindItemWithText(name, False, 0, False)
         Return If(item Is Nothing, "", item.Text & "|" & item.Group.Header & "|" & item.ImageIndex)
     End Function
 
@@ -77,6 +77,21 @@ Public Class DeviceTests
         Assert.Equal("db1|Servers|13", Shown("db1"))
         Assert.Equal({"db1"}, edit.lstDevices.Items.Cast(Of String)())
         Assert.Equal("", edit.txtName.Text & edit.txtIP.Text & edit.cboCategory.Text & edit.lblID.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ADeviceWhoseNameBeginsAnotherIsScannedAndTrashedByItsWholeName()
+        NewDatabase(TwoGroups & "INSERT INTO Componets (ComName, ComIP, ComCat) VALUES ('web10', '127.0.0.1', 'Servers'); UPDATE Settings SET ScanInterval = 0.2;")
+        Dim add = OpenFromToolbar(Function(m) m.tsbAddItem, Function() Forms.frmAddItem)
+        Assert.Empty(AddDevice(add, "web1", "nohost.invalid", "Servers"))
+
+        Assert.Empty(Messages(Sub() WaitFor(Function() Shown("web1") = "web1|Servers|0", 30)))
+        Assert.Equal("web10|Servers|13", Shown("web10"))
+
+        Dim edit = OpenFromToolbar(Function(m) m.tsbEditItem, Function() Forms.frmEditAllItems)
+        edit.lstDevices.SelectedItem = "web1"
+        Assert.Empty(Messages(AddressOf edit.btnTrash.PerformClick))
+        Assert.Equal({"web10"}, Forms.frmMain.lvMain.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
     End Sub
 
     <Fact>

@@ -51,6 +51,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ADeviceWithNoCategoryIsListedAndTheDevicesAfterItStillLoad()
+        NewDatabase(TwoGroupsThreeDevices & "INSERT INTO Componets (ComName, ComIP) VALUES ('apc', '127.0.0.1');")
+        Dim main = Forms.frmMain
+
+        Assert.Empty(Messages(AddressOf main.Show))
+
+        Assert.Equal({"apc", "db1", "switch1", "web1"}, main.lvMain.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
     Public Sub AFontSizeThatIsNotANumberShowsTheErrorAndStillLoadsTheDevices()
         NewDatabase(TwoGroupsThreeDevices & "UPDATE Settings SET FontSize = 'big';")
         Dim main = Forms.frmMain
