@@ -4,7 +4,7 @@ Public Class frmEditAllItems
     Private OriginalIP As String = ""
     Private OrginalCatagory As String = ""
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
 

@@ -421,7 +421,7 @@ Public Class frmMain
         frmConfig.Show()
     End Sub
     ''' <summary>
-    ''' Handles the Click event of the ToolStripButton1 control.
+    ''' Handles the Click event of the tsbAddItem control.
     ''' </summary>
     ''' <param name="sender">
     ''' The source of the event.
@@ -429,12 +429,12 @@ Public Class frmMain
     ''' <param name="e">
     ''' The <see cref="EventArgs"/> instance containing the event data.
     ''' </param>
-    Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs) Handles tsbAddItem.Click
+    Private Sub tsbAddItem_Click(sender As System.Object, e As System.EventArgs) Handles tsbAddItem.Click
         'Spawn the Add Item Window
         frmAddItem.Show()
     End Sub
     ''' <summary>
-    ''' Handles the Click event of the ToolStripButton2 control.
+    ''' Handles the Click event of the tsbEditItem control.
     ''' </summary>
     ''' <param name="sender">
     ''' The source of the event.
@@ -442,7 +442,7 @@ Public Class frmMain
     ''' <param name="e">
     ''' The <see cref="EventArgs"/> instance containing the event data.
     ''' </param>
-    Private Sub ToolStripButton2_Click_1(sender As System.Object, e As System.EventArgs) Handles tsbEditItem.Click
+    Private Sub tsbEditItem_Click(sender As System.Object, e As System.EventArgs) Handles tsbEditItem.Click
         'Spawn the Edit Item Window
         frmEditAllItems.Show()
     End Sub
