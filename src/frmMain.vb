@@ -158,9 +158,9 @@ Public Class frmMain
             ' connection busy.
             dbcon.Close()
             dbcon.Dispose()
-        Catch skull As Exception
+        Catch ex As Exception
             'If anything goes wrong, then the HandleError Sub in Modmain will notify you with a message box.
-            modMain.HandleError(skull.ToString)
+            modMain.HandleError(ex.ToString)
         End Try
         'Now we need to load the goups into the program.
         LoadGroups()
@@ -235,9 +235,9 @@ Public Class frmMain
             ' within each group.
             dbcon.Close()
             dbcon.Dispose()
-        Catch skull As Exception
+        Catch ex As Exception
             'If anything goes wrong, then the HandleError Sub in Modmain will notify you with a message box.
-            modMain.HandleError(skull.ToString)
+            modMain.HandleError(ex.ToString)
         End Try
     End Sub
     ''' <summary>
@@ -290,9 +290,9 @@ Public Class frmMain
             ' is disposed.
             dbcon.Close()
             dbcon.Dispose()
-        Catch skull As Exception
+        Catch ex As Exception
             'If anything goes wrong, then the HandleError Sub in Modmain will notify you with a message box.
-            modMain.HandleError(skull.ToString)
+            modMain.HandleError(ex.ToString)
         End Try
         'We will the return the group we have found it the ComCat DB, based on the ComCat field in the Componets DB.
         Return group
@@ -377,10 +377,10 @@ Public Class frmMain
             dbcon.Close()
             dbcon.Dispose()
             'Errors here are handled localy with a MsgBox.
-        Catch skull As Exception
+        Catch ex As Exception
             ' A failure shows a message box and ends this pass. The timer is switched back on
             ' below, so the next tick tries again.
-            MsgBox(skull.ToString)
+            MsgBox(ex.ToString)
         End Try
         'Contermesure for disabling scanning.
         tmrMain.Enabled = True
@@ -519,9 +519,9 @@ Public Class frmMain
             ' alongside the ones added here.
             dbcon.Close()
             dbcon.Dispose()
-        Catch skull As Exception
+        Catch ex As Exception
             'If anything goes wrong, then the HandleError Sub in Modmain will notify you with a message box.
-            HandleError(skull.ToString)
+            HandleError(ex.ToString)
         End Try
 
     End Sub
@@ -539,7 +539,7 @@ Public Class frmMain
         Try
             'Pass the ListViewGroup with the RefName as ListViewGroup Name and DisplayName as ListViewGroup Text.
             lvMain.Groups.Add(New ListViewGroup(RefName, DisplayName))
-        Catch skull As Exception
+        Catch ex As Exception
 
         End Try
 
