@@ -45,7 +45,7 @@ Public Class frmMain
         'Try to load all the settings from the Access Database and Block.
         Try
             'Create the connection with a Connection String.
-            dbcon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Ole DB Services=-4; Data Source=" & databasepath)
+            dbcon = New OleDb.OleDbConnection(ConnectionString)
             'Open the connection.
             dbcon.Open()
             'Create the command object with the SQL Command and connection object as parameters .
@@ -213,7 +213,7 @@ Public Class frmMain
         'Error Handling.
         Try
             'Create the connection with a Connection String.
-            dbcon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Ole DB Services=-4; Data Source=" & databasepath)
+            dbcon = New OleDb.OleDbConnection(ConnectionString)
             'Open the connection.
             dbcon.Open()
             'Create the command object with the SQL Command and connection object as parameters .
