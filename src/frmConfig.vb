@@ -726,7 +726,7 @@ Public Class frmConfig
             SoundFromFile.Load()
             SoundFromFile.Play()  'play the sound
         Catch ex As Exception
-            DisplayInformationMsg("I could not find the sound file that should be here " & Application.StartupPath.ToString & "\Sounds\" & cboSoundAlert.Text & ".wav")
+            DisplayInformationMsg("I could not find the sound file that should be here " & Application.StartupPath & "\Sounds\" & cboSoundAlert.Text & ".wav")
         End Try
 
     End Sub
@@ -747,7 +747,6 @@ Public Class frmConfig
             'setup our mail object
             objMail.Port = 587 'By default port 25 may be blocked by ISP
             objMail.Host = txtSMTPAddress.Text
-            msg = New System.Net.Mail.MailMessage
             msg.From = New System.Net.Mail.MailAddress("monitor@noreply.com")
             msg.[To].Add(txtEmailAddress.Text)
             msg.Subject = "Test Mail from Runtime Network Monitor"
@@ -801,9 +800,8 @@ Public Class frmConfig
             ' The globals change only after the update has run without throwing.
             EmailAddress = txtEmailAddress.Text
             SMTPServer = txtSMTPAddress.Text
-            ' Converting Checked to text and back with CBool gives the same Boolean.
-            EmailsEnabled = CBool(chkEmailAlert.Checked.ToString)
-            SoundsEnabled = CBool(chkSoundAlert.Checked.ToString)
+            EmailsEnabled = chkEmailAlert.Checked
+            SoundsEnabled = chkSoundAlert.Checked
             SoundName = cboSoundAlert.Text
 
             DisplayInformationMsg("Settings have been saved")
