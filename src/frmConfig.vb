@@ -391,7 +391,7 @@ Public Class frmConfig
             Exit Sub
         End If
 
-        Dim RefName As String
+        Dim Cat As String
         Dim sqlcmd As OleDb.OleDbCommand
         Dim SQLConn As OleDb.OleDbConnection
         Dim SQLString As String = "select * from ComcAT WHERE DisplayName = ?"
@@ -434,8 +434,8 @@ Public Class frmConfig
 
         ' For example, "Core Switches" gives "Core_Switches" for the Cat column and "CoreSwitches"
         ' for the RefName column.
-        RefName = txtAddGroup.Text.Replace(" ", "_")
-        Dim RefNameForImageList As String = txtAddGroup.Text.Replace(" ", "")
+        Cat = txtAddGroup.Text.Replace(" ", "_")
+        Dim RefName As String = txtAddGroup.Text.Replace(" ", "")
 
 
         'Insert into Database
@@ -451,8 +451,8 @@ Public Class frmConfig
             SQLCmd.CommandText = SQLString
             SQLCmd.Connection = SQLConn
             SQLCmd.Parameters.AddWithValue("?", txtAddGroup.Text)
+            SQLCmd.Parameters.AddWithValue("?", Cat)
             SQLCmd.Parameters.AddWithValue("?", RefName)
-            SQLCmd.Parameters.AddWithValue("?", RefNameForImageList)
             DA = New System.Data.OleDb.OleDbDataAdapter
             DA.SelectCommand = SQLCmd
             DS = New DataSet
@@ -460,7 +460,7 @@ Public Class frmConfig
             SQLConn.Close()
             SQLConn.Dispose()
             ' The main list gets the group at once, under the RefName that LoadGroups gives it.
-            frmMain.AddGroupToCollection(txtAddGroup.Text, RefNameForImageList)
+            frmMain.AddGroupToCollection(txtAddGroup.Text, RefName)
 
         Catch ex As Exception
             HandleError(ex.ToString)
